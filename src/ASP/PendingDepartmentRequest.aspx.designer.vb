@@ -8,6 +8,7 @@ Imports System.Web.UI.HtmlControls
 Namespace ASP
 Public Class pharmacy_pendingdepartmentrequest_aspx
     Inherits Global.Pharmacy_PendingDepartmentRequest
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
@@ -41,7 +42,7 @@ Public Class pharmacy_pendingdepartmentrequest_aspx
     <DebuggerNonUserCode>
     Private Sub __BuildControlContent1(ByVal __ctrl As Control)
         Dim parser As IParserAccessor = __ctrl
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 10359, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 1006, True))
     End Sub
 
     <DebuggerNonUserCode>
@@ -176,7 +177,7 @@ Public Class pharmacy_pendingdepartmentrequest_aspx
         ctrl.TemplateControl = Me
         ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control3))
         ctrl.ID = "UpdatePanel1"
-        DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "margin-top: 0px; width: 100%; box-sizing: border-box;")
+        If TypeOf CObj(ctrl) Is IAttributeAccessor Then DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "margin-top: 0px; width: 100%; box-sizing: border-box;")
         Return ctrl
     End Function
 
@@ -693,7 +694,7 @@ Public Class pharmacy_pendingdepartmentrequest_aspx
         ctrl.TemplateControl = Me
         ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control4))
         ctrl.ID = "UpdatePanel2"
-        DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "box-sizing: border-box; padding: 0px; height: 77%; margin-top: 0px; margin: 4px;")
+        If TypeOf CObj(ctrl) Is IAttributeAccessor Then DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "box-sizing: border-box; padding: 0px; height: 77%; margin-top: 0px; margin: 4px;")
         __BuildControl__control49(ctrl.Triggers)
         Return ctrl
     End Function
@@ -801,7 +802,7 @@ Public Class pharmacy_pendingdepartmentrequest_aspx
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & " "))
         loadMessage = __BuildControldivLoadMessage()
         parser.AddParsedSubObject(loadMessage)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10359, 413, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1006, 172, True))
         filterPanel = __BuildControlUpdatePanel1()
         parser.AddParsedSubObject(filterPanel)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            </div>" & vbCrLf & "        </div>" & vbCrLf & "        "))
@@ -831,7 +832,7 @@ Public Class pharmacy_pendingdepartmentrequest_aspx
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         cancelRights = __BuildControlhdnCancelRights()
         parser.AddParsedSubObject(cancelRights)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10772, 508, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1178, 2, True))
     End Sub
 
     <DebuggerNonUserCode>
