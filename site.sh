@@ -80,9 +80,9 @@ http {
 CONF
     nginx -c "$run/nginx.conf"
 
-    # The first request compiles the master page: wait for the sign-in page to answer.
+    # The first request of the page compiles its master page: wait for it to answer.
     for _ in $(seq 60); do
-        curl -sf -o /dev/null "http://$HOST:$WEB_PORT/Login.aspx" && break
+        curl -sf -o /dev/null "http://$HOST:$WEB_PORT/Pharmacy/PendingDepartmentRequest.aspx" && break
         sleep 2
     done
     echo "Sign in at http://$HOST:$WEB_PORT/Login.aspx?HoCode=H1&PHCode=OU1"

@@ -93,7 +93,7 @@ Public Class PendingDepartmentRequestTests
 
         driver.FindElement(By.Name("HoCode")).SendKeys("H" & code)
         driver.FindElement(By.Name("PHCode")).SendKeys("O" & code & Keys.Enter)
-        Assert.EndsWith("/Pharmacy/PendingDepartmentRequest.aspx", driver.Url)
+        WaitUntil(Function() driver.Url.EndsWith("/Pharmacy/PendingDepartmentRequest.aspx"))
         Assert.Equal(Day(0), Find("txtFDate").GetAttribute("value"))
     End Sub
 

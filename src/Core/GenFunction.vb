@@ -7,7 +7,7 @@ Namespace Cylaza.Mediware.CAS.Core
     Public Class GenFunction
 
         ' Where the browser goes when the session holds no hospital code.
-        Public Const SignInUrl As String = "~/Login.aspx"
+        Private Const SignInUrl As String = "~/Login.aspx"
 
         Public Sub CheckSession()
             If HttpContext.Current.Session("HoCode") Is Nothing Then
