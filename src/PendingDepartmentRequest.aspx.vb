@@ -76,8 +76,8 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
                 Exit Sub
             End If
 
-            ' An unparseable from date is blanked, so the filter below falls back to the
-            ' to-date-only branch.
+            ' An unparseable from or to date is blanked, so the filter below falls back to the
+            ' branch of the other date.
             Success = objGenFunc.ConvertToDate(txtFDate.Text.ToString(), fdate, "dd/MM/yyyy")  ' From date
             If Success = False Then
                 txtFDate.Text = ""
@@ -85,6 +85,9 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
 
 
             Success = objGenFunc.ConvertToDate(txtTDate.Text.ToString(), tdate, "dd/MM/yyyy")  ' To date
+            If Success = False Then
+                txtTDate.Text = ""
+            End If
 
 
 
@@ -138,6 +141,8 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
 
         Catch ex As Exception
             DTAdBill.Dispose()
+            objGenFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            objGenFunc.RunScript(Me, "ShowError('Error','The pending requests could not be loaded');", False)
         End Try
     End Sub
 

@@ -131,18 +131,20 @@ Public Class PendingDepartmentRequestTests
         Assert.Equal("D-5,D-2", Rows())
     End Sub
 
-    ' From only, To only, From after To (From becomes To), and an unreadable From (blanked, To alone applies).
+    ' From only, To only, From after To (From becomes To), and an unreadable From or To (blanked, the other alone applies).
     <Theory>
     <InlineData(-5, Nothing, "D-5,D-2,D0", -5)>
     <InlineData(Nothing, -5, "D-10,D-5", Nothing)>
     <InlineData(-2, -5, "D-5", -5)>
     <InlineData(99, -5, "D-10,D-5", Nothing)>
+    <InlineData(-5, 99, "D-5,D-2,D0", -5)>
     Public Sub DateRulesOfTheSearch(ByVal fromDay As Integer?, ByVal toDay As Integer?, ByVal expected As String, ByVal fromAfter As Integer?)
         For Each offset In {-10, -5, -2, 0}
             AddRequest(offset)
         Next
         SignIn()
-        Search(If(fromDay = 99, "31/31/2026", If(fromDay.HasValue, Day(fromDay.Value), "")), If(toDay.HasValue, Day(toDay.Value), ""))
+        Search(If(fromDay = 99, "31/31/2026", If(fromDay.HasValue, Day(fromDay.Value), "")),
+               If(toDay = 99, "31/31/2026", If(toDay.HasValue, Day(toDay.Value), "")))
         Assert.Equal(expected, Rows())
         Assert.Equal(If(fromAfter.HasValue, Day(fromAfter.Value), ""), Find("txtFDate").GetAttribute("value"))
     End Sub
@@ -156,6 +158,15 @@ Public Class PendingDepartmentRequestTests
         Assert.Equal(6, driver.FindElements(By.CssSelector("[id$=grdpharmacy] th")).Count)
         WaitUntil(Function() driver.FindElements(By.CssSelector(".ui-dialog")).Any(Function(e) e.Displayed))
         Assert.Contains("Enter any search criteria", driver.FindElement(By.CssSelector(".ui-dialog")).Text)
+    End Sub
+
+    ' With no pharmacy OU code in the session the search fails; the page says so rather than showing an empty list.
+    <Fact>
+    Public Sub FailedSearchShowsAnError()
+        driver.Manage().Cookies.DeleteAllCookies()
+        driver.Navigate().GoToUrl(SiteUrl & "/Login.aspx?HoCode=H" & code)
+        WaitUntil(Function() driver.FindElements(By.CssSelector(".ui-dialog")).Any(Function(e) e.Displayed))
+        Assert.Contains("could not be loaded", driver.FindElement(By.CssSelector(".ui-dialog")).Text)
     End Sub
 
     <Fact>
