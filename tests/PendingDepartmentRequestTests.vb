@@ -67,6 +67,12 @@ Public Class PendingDepartmentRequestTests
         Loop
     End Sub
 
+    ' The text of the message dialog, once it shows.
+    Private Function DialogText() As String
+        WaitUntil(Function() driver.FindElements(By.CssSelector(".ui-dialog")).Any(Function(e) e.Displayed))
+        Return driver.FindElement(By.CssSelector(".ui-dialog")).Text
+    End Function
+
     ' Types the dates as a user does and clicks Search; returns when the async postback has replaced the grid.
     Private Sub Search(ByVal fromDate As String, ByVal toDate As String)
         Dim grid As IWebElement = Find("grdpharmacy")
@@ -156,8 +162,7 @@ Public Class PendingDepartmentRequestTests
         Search("", "")
         Assert.Equal("", Rows())
         Assert.Equal(6, driver.FindElements(By.CssSelector("[id$=grdpharmacy] th")).Count)
-        WaitUntil(Function() driver.FindElements(By.CssSelector(".ui-dialog")).Any(Function(e) e.Displayed))
-        Assert.Contains("Enter any search criteria", driver.FindElement(By.CssSelector(".ui-dialog")).Text)
+        Assert.Contains("Enter any search criteria", DialogText())
     End Sub
 
     ' With no pharmacy OU code in the session the search fails; the page says so rather than showing an empty list.
@@ -165,8 +170,7 @@ Public Class PendingDepartmentRequestTests
     Public Sub FailedSearchShowsAnError()
         driver.Manage().Cookies.DeleteAllCookies()
         driver.Navigate().GoToUrl(SiteUrl & "/Login.aspx?HoCode=H" & code)
-        WaitUntil(Function() driver.FindElements(By.CssSelector(".ui-dialog")).Any(Function(e) e.Displayed))
-        Assert.Contains("could not be loaded", driver.FindElement(By.CssSelector(".ui-dialog")).Text)
+        Assert.Contains("could not be loaded", DialogText())
     End Sub
 
     <Fact>
