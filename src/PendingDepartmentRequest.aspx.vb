@@ -33,7 +33,7 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
     Private Sub SearchPatient()
         Dim bllIndent As New IndentBLL()
         Dim bllSettings As New SettingsBLL()
-        Dim HospitalSettingsDto As New HospitalSettingsDto
+        Dim hospitalSettings As New HospitalSettingsDto
 
         Dim DTAdBill As New DataTable
         Dim objGenFunc As New GenFunction
@@ -57,7 +57,7 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
 
         Try
 
-            HospitalSettingsDto = bllSettings.GetHospitalSettings()
+            hospitalSettings = bllSettings.GetHospitalSettings()
             ' Only the first matching pharmacy row supplies the PH_CODE filter; with no rows, only
             ' the hospital code restricts results.
             DTPhcodes = pharmacyBLL.GetPharmacyByOuCode(Session("PHCode").ToString())
@@ -119,7 +119,7 @@ Partial Public Class Pharmacy_PendingDepartmentRequest
 
             Dim DtCol As New DataColumn
             DtCol.ColumnName = "Photo"
-            DtCol.DefaultValue = HospitalSettingsDto.WebImagePath & "\PatientPhoto\"
+            DtCol.DefaultValue = hospitalSettings.WebImagePath & "\PatientPhoto\"
             DTAdBill.Columns.Add(DtCol)
             ' hidHeight holds a row count; values of 1 or less, or non-numeric text (Val gives 0),
             ' fall back to 11 rows.
