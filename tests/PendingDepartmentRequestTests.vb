@@ -178,10 +178,10 @@ Public Class PendingDepartmentRequestTests
         AddRequest(0, "High", "High")
         AddRequest(0, "Normal")
         SignIn()
-        Dim rows = driver.FindElements(By.CssSelector("[id$=grdpharmacy] tbody tr"))
-        Assert.Equal("rgba(255, 0, 0, 1)", rows(0).GetCssValue("color"))
-        Assert.NotEqual("rgba(255, 0, 0, 1)", rows(1).GetCssValue("color"))
-        Assert.All(rows, Sub(row) Assert.Equal(6, row.FindElements(By.TagName("td")).Count))
+        Dim gridRows = driver.FindElements(By.CssSelector("[id$=grdpharmacy] tbody tr"))
+        Assert.Equal("rgba(255, 0, 0, 1)", gridRows(0).GetCssValue("color"))
+        Assert.NotEqual("rgba(255, 0, 0, 1)", gridRows(1).GetCssValue("color"))
+        Assert.All(gridRows, Sub(row) Assert.Equal(6, row.FindElements(By.TagName("td")).Count))
     End Sub
 
     <Fact>
